@@ -238,6 +238,11 @@ Public Class GalvoFenPlayer
 
     End Sub
 
+    Private Sub DomPlayer_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        myFormDragging = True
+        myPointClicked = New Point(e.X, e.Y)
+    End Sub
+
     Private Sub DomPlayer_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         myFormDragging = False
     End Sub

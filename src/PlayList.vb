@@ -347,6 +347,11 @@ Public Class PlayList
     'Implementing Dragging Event(No Window Border)
     Private myFormDragging As Boolean = False
     Private myPointClicked As Point
+    Private Sub PlayList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        myFormDragging = True
+        myPointClicked = New Point(e.X, e.Y)
+    End Sub
+
     Private Sub PlayList_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If myFormDragging Then
             Dim myNewPointLocation As Point = Me.PointToScreen(New Point(e.X, e.Y))
