@@ -301,6 +301,9 @@ Public Class GalvoFenPlayer
                 AxMediaPlayer1.mediaCollection.add(OpenFileDialog1.FileName)
                 PlayList.ListBox1.Items.Add(AxMediaPlayer1.currentMedia.name)
                 StatusBar1.Panels(0).Text = AxMediaPlayer1.URL
+                PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
+                PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
+                PlayList.count += 1
                 Label2.Text = AxMediaPlayer1.currentMedia.name
 
                 playButton.Enabled = True

@@ -90,7 +90,62 @@ Public MustInherit Class UiTest
         CallHidden(target, "On" & eventName, If(args, EventArgs.Empty))
     End Sub
 
-    Protected Shared Function HiddenField(ByVal target As Object, ByVal name As String) As Object
-        Return GetType(FileDialog).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+    Private Shared Function Field(Of T)(ByVal owner As Type, ByVal target As Object, ByVal name As String) As T
+        Return CType(owner.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target), T)
+    End Function
+
+    ''' <summary>
+    ''' Answers the file dialog that opens next as a user would: types the path and presses Open,
+    ''' or presses Cancel when the path is Nothing.
+    ''' </summary>
+    Protected Shared Sub Answer(ByVal dialog As FileDialog, ByVal path As String)
+        Dim poll As New System.Windows.Forms.Timer() With {.Interval = 20}
+        AddHandler poll.Tick, Sub()
+                                  Dim shown As Form = Field(Of Form)(GetType(CommonDialog), dialog, "form")
+                                  If shown Is Nothing OrElse Not shown.Visible Then Return
+                                  poll.Dispose()
+                                  If path Is Nothing Then
+                                      Field(Of Button)(GetType(FileDialog), dialog, "cancelButton").PerformClick()
+                                  Else
+                                      Field(Of ComboBox)(GetType(FileDialog), dialog, "fileNameComboBox").Text = path
+                                      Field(Of Button)(GetType(FileDialog), dialog, "openSaveButton").PerformClick()
+                                  End If
+                              End Sub
+        poll.Start()
+    End Sub
+
+    ''' <summary>Writes a silent WAV file (8 kHz, 8-bit, mono) of the given length for the player to open.</summary>
+    Protected Shared Function Wav(ByVal name As String, ByVal seconds As Double) As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "galvofen-tests")
+        Directory.CreateDirectory(folder)
+        Dim file As String = Path.Combine(folder, name & ".wav")
+        Dim size As Integer = CInt(8000 * seconds)
+        Using w As New BinaryWriter(IO.File.Create(file))
+            w.Write("RIFF".ToCharArray())
+            w.Write(36 + size)
+            w.Write("WAVEfmt ".ToCharArray())
+            w.Write(16)
+            w.Write(CShort(1))
+            w.Write(CShort(1))
+            w.Write(8000)
+            w.Write(8000)
+            w.Write(CShort(1))
+            w.Write(CShort(8))
+            w.Write("data".ToCharArray())
+            w.Write(size)
+            w.Write(New Byte(size - 1) {})
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>Opens a file with the main window's Open button, answering its dialog.</summary>
+    Protected Shared Sub OpenWithButton(ByVal file As String)
+        Answer(Player.OpenFileDialog1, file)
+        Raise(Player.addButton, "Click")
+    End Sub
+
+    ''' <summary>The placeholder images are plain, so an image is told by its colour.</summary>
+    Protected Shared Function Shade(ByVal image As Image) As Color
+        Return CType(image, Bitmap).GetPixel(0, 0)
     End Function
 End Class
