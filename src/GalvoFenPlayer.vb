@@ -198,9 +198,10 @@ Public Class GalvoFenPlayer
             AxMediaPlayer1.URL = MyFiles(i)
 
             PlayList.ListBox1.Items.Add(AxMediaPlayer1.currentMedia.name)
-            ' Each drop writes its entries from index 0, not from PlayList.count.
-            PlayList.urlArray(i) = MyFiles(i)
-            PlayList.mediaArray(i) = AxMediaPlayer1.currentMedia.name
+            ' New entries are placed after the existing ones, starting at slot PlayList.count.
+            PlayList.urlArray(PlayList.count + i) = MyFiles(i)
+            PlayList.mediaArray(PlayList.count + i) = AxMediaPlayer1.currentMedia.name
+            c = PlayList.count + i
 
         Next
 
@@ -210,7 +211,7 @@ Public Class GalvoFenPlayer
 
         ' After the loop, i is one past the upper bound, which equals the number of dropped files.
         ' Example: 3 files leave i at 3.
-        PlayList.count = i
+        PlayList.count += i
         PlayList.Show()
         PictureBox1.Hide()
     End Sub
@@ -303,6 +304,7 @@ Public Class GalvoFenPlayer
                 StatusBar1.Panels(0).Text = AxMediaPlayer1.URL
                 PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
                 PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
+                c = PlayList.count
                 PlayList.count += 1
                 Label2.Text = AxMediaPlayer1.currentMedia.name
 
@@ -412,6 +414,7 @@ Public Class GalvoFenPlayer
             StatusBar1.Panels(0).Text = AxMediaPlayer1.URL
             PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
             PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
+            c = PlayList.count
             PlayList.count += 1
 
             Label2.Text = AxMediaPlayer1.currentMedia.name
@@ -463,6 +466,7 @@ Public Class GalvoFenPlayer
             StatusBar1.Panels(0).Text = AxMediaPlayer1.URL
             PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
             PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
+            c = PlayList.count
             PlayList.count += 1
 
             Label2.Text = AxMediaPlayer1.currentMedia.name
@@ -604,14 +608,14 @@ Public Class GalvoFenPlayer
 
     Private Sub TrackBar1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
         ' The last part of the bar, from 97 to 100, loads the next entry, whether it is reached by
-        ' playback or by dragging. c counts up while it is below the ListBox item count and then
-        ' restarts at 1.
+        ' playback or by dragging. c moves on to the next entry, and from the last one back to
+        ' the first.
         If TrackBar1.Value >= 97 Then
-            If c < PlayList.ListBox1.Items.Count Then
+            If c + 1 < PlayList.ListBox1.Items.Count Then
                 c += 1
                 AxMediaPlayer1.URL = PlayList.urlArray(c)
             Else
-                c = 1
+                c = 0
                 AxMediaPlayer1.URL = PlayList.urlArray(c)
             End If
 

@@ -37,7 +37,7 @@ Public Class PlayList
             ListBox1.Items.Add(GalvoFenPlayer.AxMediaPlayer1.currentMedia.name)
             ' New entries are placed after the existing ones, starting at slot Me.count.
             urlArray(Me.count + i) = filename(i)
-            GalvoFenPlayer.c = GalvoFenPlayer.c
+            GalvoFenPlayer.c = Me.count + i
             mediaArray(Me.count + i) = GalvoFenPlayer.AxMediaPlayer1.currentMedia.name
         Next
         Me.count = Me.count + i
@@ -68,7 +68,7 @@ Public Class PlayList
         For i = 0 To urlArray.Length - 1
             If ListBox1.SelectedItem.Equals(mediaArray(i)) Then
                 GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                GalvoFenPlayer.c = i + 1
+                GalvoFenPlayer.c = i
                 GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
                 GalvoFenPlayer.Label2.Text = mediaArray(i)
                 count = count + 1
@@ -183,9 +183,10 @@ Public Class PlayList
                 GalvoFenPlayer.AxMediaPlayer1.URL = OpenFileDialog1.FileName
                 GalvoFenPlayer.c = 0
                 GalvoFenPlayer.PictureBox1.Hide()
-                ' The text after the last "\" is the display name. For example, "C:\Music\a.mp3"
-                ' gives "a.mp3". It is stored in mediaArray so the list lookups match it.
-                tmp = Split(sname, "\")
+                ' The text after the last directory separator is the display name. For example,
+                ' "C:\Music\a.mp3" on Windows gives "a.mp3". It is stored in mediaArray so the list
+                ' lookups match it.
+                tmp = Split(sname, IO.Path.DirectorySeparatorChar)
                 ListBox1.Items.Add(tmp(tmp.Length - 1))
                 GalvoFenPlayer.StatusBar1.Panels(0).Text = GalvoFenPlayer.AxMediaPlayer1.URL
                 urlArray(Me.count) = OpenFileDialog1.FileName
@@ -201,7 +202,7 @@ Public Class PlayList
             Else
                 GalvoFenPlayer.PictureBox1.Hide()
                 GalvoFenPlayer.AxMediaPlayer1.mediaCollection.add(sname)
-                tmp = Split(sname, "\")
+                tmp = Split(sname, IO.Path.DirectorySeparatorChar)
                 ListBox1.Items.Add(tmp(tmp.Length - 1))
                 urlArray(Me.count) = OpenFileDialog1.FileName
                 mediaArray(Me.count) = tmp(tmp.Length - 1)
@@ -273,6 +274,7 @@ Public Class PlayList
         ' An empty list is left alone, so the player is not stopped.
         If ListBox1.Items.Count <> 0 Then
             ListBox1.Items.Clear()
+            count = 0
             GalvoFenPlayer.AxMediaPlayer1.Ctlcontrols.stop()
             GalvoFenPlayer.AxMediaPlayer1.URL = ""
             GalvoFenPlayer.stopButton.Enabled = False
