@@ -42,6 +42,7 @@ Partial Class tray
         '
         'Icon1
         '
+        Me.components.Add(Me.Icon1) 'Mono's NotifyIcon(container) leaves it out, and tray_Shown reads Icon1.Container
         Me.Icon1.Text = "Icon1"
         Me.Icon1.Visible = True
         '

@@ -55,18 +55,22 @@ Public MustInherit Class UiTest
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim()
             work.Add(Sub()
-                         Try
-                             body()
-                         Catch ex As Exception
-                             failure = ex
-                         Finally
-                             done.Set()
-                         End Try
+                         failure = Attempt(body)
+                         done.Set()
                      End Sub)
             done.Wait()
         End Using
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
+
+    Private Shared Function Attempt(ByVal body As Action) As Exception
+        Try
+            body()
+            Return Nothing
+        Catch ex As Exception
+            Return ex
+        End Try
+    End Function
 
     ''' <summary>Calls a member that the program or WinForms keeps hidden, as the framework would.</summary>
     Protected Shared Function CallHidden(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
