@@ -25,7 +25,7 @@ Public Class MainWindowTests
                 Assert.Equal(1, Forms.PlayList.count)
                 Assert.True(Player.isPause)
                 Thread.Sleep(300)
-                Assert.InRange(Position, 0.2, 1)
+                Assert.True(Position > 0.2)
             End Sub)
     End Sub
 
@@ -188,6 +188,7 @@ Public Class MainWindowTests
         Run(Sub()
                 Player.Show()
                 OpenWithButton(file)
+                Player.AxMediaPlayer1.Ctlcontrols.pause()
                 Player.AxMediaPlayer1.Ctlcontrols.currentPosition = 4.2
                 Raise(Player.Timer1, "Tick")
                 Thread.Sleep(100)

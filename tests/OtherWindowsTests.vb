@@ -33,6 +33,7 @@ Public Class OtherWindowsTests
                 Assert.Equal({"compact"}, Forms.PlayList.ListBox1.Items.Cast(Of String)())
                 Assert.Equal(file, Forms.PlayList.urlArray(0))
                 Assert.True(Player.isPause)
+                Player.AxMediaPlayer1.Ctlcontrols.pause()
                 Player.AxMediaPlayer1.Ctlcontrols.currentPosition = 10
                 Raise(Player.Timer1, "Tick")
                 Raise(compact.Timer1, "Tick")
@@ -45,10 +46,11 @@ Public Class OtherWindowsTests
                 Assert.Equal(paused, Player.AxMediaPlayer1.Ctlcontrols.currentPosition)
                 Raise(compact.nextButton, "Click")
                 Thread.Sleep(200)
-                Assert.True(Player.AxMediaPlayer1.Ctlcontrols.currentPosition > paused + 0.5)
+                Dim forward As Double = Player.AxMediaPlayer1.Ctlcontrols.currentPosition
+                Assert.True(forward > paused + 0.5)
                 Raise(compact.preButton, "Click")
                 Thread.Sleep(200)
-                Assert.True(Player.AxMediaPlayer1.Ctlcontrols.currentPosition < paused + 0.5)
+                Assert.True(Player.AxMediaPlayer1.Ctlcontrols.currentPosition < forward - 0.5)
                 Raise(compact.stopButton, "Click")
                 Assert.Equal(0, Player.AxMediaPlayer1.Ctlcontrols.currentPosition)
                 Raise(compact.playListButton, "Click")
