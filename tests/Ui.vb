@@ -8,7 +8,7 @@ Imports System.Threading
 
 ''' <summary>
 ''' The program's forms are My.Forms default instances, one set a thread, so every test runs its
-''' body on one thread of its own (Ui.Run) and starts from new forms.
+''' body on one thread of its own (Run) and starts from new forms.
 ''' </summary>
 Public MustInherit Class UiTest
     Private Shared ReadOnly work As New BlockingCollection(Of Action)()
@@ -55,22 +55,18 @@ Public MustInherit Class UiTest
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim()
             work.Add(Sub()
-                         failure = Attempt(body)
-                         done.Set()
+                         Try
+                             body()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             done.Set()
+                         End Try
                      End Sub)
             done.Wait()
         End Using
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
-
-    Private Shared Function Attempt(ByVal body As Action) As Exception
-        Try
-            body()
-            Return Nothing
-        Catch ex As Exception
-            Return ex
-        End Try
-    End Function
 
     ''' <summary>Calls a member that the program or WinForms keeps hidden, as the framework would.</summary>
     Protected Shared Function CallHidden(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
