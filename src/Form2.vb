@@ -111,7 +111,7 @@ Public Class Form2
             GalvoFenPlayer.OpenFileDialog1.ShowDialog()       ' open file open dialog
             ' The dialog result is not checked; only an empty file name counts as no choice.
             If GalvoFenPlayer.OpenFileDialog1.FileName <> "" Then         'if it has name
-                Timer1.Enabled = True                                   'enabled timer
+                GalvoFenPlayer.Timer1.Enabled = True                    'enabled timer
                 GalvoFenPlayer.AxMediaPlayer1.URL = GalvoFenPlayer.OpenFileDialog1.FileName     'copy file open dialog's url to player1 of the url
                 GalvoFenPlayer.AxMediaPlayer1.mediaCollection.add(GalvoFenPlayer.OpenFileDialog1.FileName)  'add to play list
                 ' This reads currentMedia after the URL is set above, so the list shows the new

@@ -29,6 +29,7 @@ Public Class OtherWindowsTests
                 Assert.False(Player.Visible)
                 Answer(Player.OpenFileDialog1, file)
                 Raise(compact.playButton, "Click")
+                Assert.True(Player.Timer1.Enabled)
                 Assert.Equal(file, Player.AxMediaPlayer1.URL)
                 Assert.Equal({"compact"}, Forms.PlayList.ListBox1.Items.Cast(Of String)())
                 Assert.Equal(file, Forms.PlayList.urlArray(0))
