@@ -4,12 +4,6 @@ Imports NorlaRo._0.My.Resources
 Public Class MainWindowTests
     Inherits UiTest
 
-    Private Shared ReadOnly Property Position As Double
-        Get
-            Return Player.AxMediaPlayer1.Ctlcontrols.currentPosition
-        End Get
-    End Property
-
     <Fact>
     Public Sub OpenButtonLoadsAndPlaysTheChosenFile()
         Dim file As String = Wav("open me", 3)

@@ -42,18 +42,18 @@ Public Class OtherWindowsTests
                 Assert.Equal(Player.Label2.Text, compact.Label1.Text)
                 Raise(compact.playButton, "Click")
                 Assert.False(Player.isPause)
-                Dim paused As Double = Player.AxMediaPlayer1.Ctlcontrols.currentPosition
+                Dim paused As Double = Position
                 Thread.Sleep(150)
-                Assert.Equal(paused, Player.AxMediaPlayer1.Ctlcontrols.currentPosition)
+                Assert.Equal(paused, Position)
                 Raise(compact.nextButton, "Click")
                 Thread.Sleep(200)
-                Dim forward As Double = Player.AxMediaPlayer1.Ctlcontrols.currentPosition
+                Dim forward As Double = Position
                 Assert.True(forward > paused + 0.5)
                 Raise(compact.preButton, "Click")
                 Thread.Sleep(200)
-                Assert.True(Player.AxMediaPlayer1.Ctlcontrols.currentPosition < forward - 0.5)
+                Assert.True(Position < forward - 0.5)
                 Raise(compact.stopButton, "Click")
-                Assert.Equal(0, Player.AxMediaPlayer1.Ctlcontrols.currentPosition)
+                Assert.Equal(0, Position)
                 Raise(compact.playListButton, "Click")
                 Assert.False(compact.Visible)
                 Assert.True(Player.Visible)

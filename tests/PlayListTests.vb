@@ -111,7 +111,7 @@ Public Class PlayListTests
                 Assert.False(Player.isPause)
                 Assert.True(Player.PictureBox1.Visible)
                 Thread.Sleep(100)
-                Assert.Equal(0, Player.AxMediaPlayer1.Ctlcontrols.currentPosition)
+                Assert.Equal(0, Position)
                 List.ListBox1.SelectedIndex = 1
                 Raise(List.del, "Click")
                 Assert.Equal({"keep"}, Names())

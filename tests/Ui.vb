@@ -51,6 +51,13 @@ Public MustInherit Class UiTest
         End Get
     End Property
 
+    ''' <summary>The main player's playback position, in seconds.</summary>
+    Protected Shared ReadOnly Property Position As Double
+        Get
+            Return Player.AxMediaPlayer1.Ctlcontrols.currentPosition
+        End Get
+    End Property
+
     Protected Shared Sub Run(ByVal body As Action)
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim()
