@@ -3,7 +3,9 @@ Public Class PlayList
     Dim isMax As Boolean = False      'Window maximize
     ''' <summary>
     ''' Each playlist entry is kept in two parallel slots: urlArray(k) holds the full path and
-    ''' mediaArray(k) the name shown in ListBox1. Both arrays hold 31 entries (indices 0 to 30).
+    ''' mediaArray(k) the name shown in ListBox1, in the list's order. Both arrays start with 31
+    ''' slots (indices 0 to 30); each add first grows them to 31 slots past count, so the new
+    ''' entries fit and the slots past the last entry stay empty.
     ''' </summary>
     Public urlArray(30), mediaArray(30) As String
     ''' <summary>
@@ -26,6 +28,7 @@ Public Class PlayList
         ' local is still 0, so this reads the upper bound of dimension 0. For example, 3 dropped
         ' files give 2.
         Dim count As Integer = filename.GetUpperBound(count)
+        ReDim Preserve urlArray(Me.count + count + 30), mediaArray(Me.count + count + 30)
         Dim i As Integer
         Dim name As String
         For i = 0 To count
@@ -94,18 +97,21 @@ Public Class PlayList
         ' entry is selected.
         If e.KeyCode = Keys.Delete And ListBox1.SelectedItem <> "" Then
             For i = 0 To count - 1
-                If ListBox1.SelectedItem = mediaArray(i) Then
+                ' The slots keep the list's order, so the selected entry's slot is the one at its
+                ' index, even where another entry has the same name.
+                If ListBox1.SelectedItem = mediaArray(i) And i = ListBox1.SelectedIndex Then
                     ' The selected entry is not the first. Its slot takes the path and name of the
-                    ' entry before it, and the player loads that file.
+                    ' entry before it, and the player loads that file, which is entry i - 1 once
+                    ' the slot leaves the arrays below.
                     If ListBox1.SelectedIndex - 1 <> -1 Then
                         urlArray(i) = urlArray(i - 1)
                         GalvoFenPlayer.c = i - 1
                         mediaArray(i) = mediaArray(i - 1)
                         GalvoFenPlayer.Label2.Text = ListBox1.Items(ListBox1.SelectedIndex - 1)
                         GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                        GalvoFenPlayer.c = i
+                        GalvoFenPlayer.c = i - 1
                         GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
-                        ListBox1.Items.Remove(ListBox1.SelectedItem)
+                        ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                     Else
                         ' The only entry is being removed, so the player returns to its idle text
                         ' and an empty URL.
@@ -129,6 +135,10 @@ Public Class PlayList
 
                         End If
                     End If
+                    ' The deleted entry's slot leaves both arrays, and the later slots move up.
+                    Array.Copy(urlArray, i + 1, urlArray, i, urlArray.Length - i - 1)
+                    Array.Copy(mediaArray, i + 1, mediaArray, i, mediaArray.Length - i - 1)
+                    count = count - 1
                 End If
             Next
             ' Whichever branch ran, playback is stopped and rewound to position 0 after a delete.
@@ -179,6 +189,7 @@ Public Class PlayList
             GalvoFenPlayer.AxMediaPlayer1.settings.autoStart = True
             GalvoFenPlayer.Timer1.Enabled = True
             sname = OpenFileDialog1.FileName
+            ReDim Preserve urlArray(Me.count + 30), mediaArray(Me.count + 30)
             If ListBox1.Items.Count = 0 Then
                 GalvoFenPlayer.AxMediaPlayer1.URL = OpenFileDialog1.FileName
                 GalvoFenPlayer.c = 0
@@ -215,8 +226,8 @@ Public Class PlayList
                 GalvoFenPlayer.nextButton.Enabled = True
             End If
         Else
-            ' A cancelled dialog disables the play button.
-            GalvoFenPlayer.playButton.Enabled = False
+            ' A cancelled dialog disables the play button while the list is empty.
+            GalvoFenPlayer.playButton.Enabled = ListBox1.Items.Count <> 0
         End If
     End Sub
 
@@ -225,15 +236,16 @@ Public Class PlayList
         Dim i As Integer
         ' Only the filled slots, 0 to count - 1, are searched.
         For i = 0 To count - 1
-            If ListBox1.SelectedItem = mediaArray(i) Then
+            ' As with the Delete key, the selected entry's slot is the one at its index.
+            If ListBox1.SelectedItem = mediaArray(i) And i = ListBox1.SelectedIndex Then
                 If ListBox1.SelectedIndex - 1 <> -1 Then
                     urlArray(i) = urlArray(i - 1)
                     mediaArray(i) = mediaArray(i - 1)
                     GalvoFenPlayer.Label2.Text = ListBox1.Items(ListBox1.SelectedIndex - 1)
                     GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                    GalvoFenPlayer.c = i
+                    GalvoFenPlayer.c = i - 1
                     GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
-                    ListBox1.Items.Remove(ListBox1.SelectedItem)
+                    ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                 Else
                     If ListBox1.Items.Count = 1 Then
                         GalvoFenPlayer.StatusBarPanel1.Text = "Ready"
@@ -253,6 +265,9 @@ Public Class PlayList
                     End If
 
                 End If
+                Array.Copy(urlArray, i + 1, urlArray, i, urlArray.Length - i - 1)
+                Array.Copy(mediaArray, i + 1, mediaArray, i, mediaArray.Length - i - 1)
+                count = count - 1
             End If
         Next
         ' As with the Delete key, playback is stopped and rewound after a delete, whichever branch
@@ -275,6 +290,7 @@ Public Class PlayList
         If ListBox1.Items.Count <> 0 Then
             ListBox1.Items.Clear()
             count = 0
+            ReDim urlArray(30), mediaArray(30)
             GalvoFenPlayer.AxMediaPlayer1.Ctlcontrols.stop()
             GalvoFenPlayer.AxMediaPlayer1.URL = ""
             GalvoFenPlayer.stopButton.Enabled = False

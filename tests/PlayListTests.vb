@@ -22,6 +22,20 @@ Public Class PlayListTests
         Raise(List.add, "Click")
     End Sub
 
+    ''' <summary>Short files enough to fill more than the playlist's first 31 slots.</summary>
+    Private Shared Function Many(ByVal howMany As Integer) As String()
+        Return Enumerable.Range(0, howMany).Select(Function(k) Wav("many " & k, 1)).ToArray()
+    End Function
+
+    ''' <summary>A copy of the file under the same name in another folder.</summary>
+    Private Shared Function Elsewhere(ByVal file As String) As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetDirectoryName(file), "elsewhere")
+        IO.Directory.CreateDirectory(folder)
+        Dim copy As String = IO.Path.Combine(folder, IO.Path.GetFileName(file))
+        IO.File.Copy(file, copy, True)
+        Return copy
+    End Function
+
     <Fact>
     Public Sub PlayListButtonShowsAndHidesThePlaylist()
         Run(Sub()
@@ -53,8 +67,12 @@ Public Class PlayListTests
                 Assert.Equal(a, Player.AxMediaPlayer1.URL)
                 Answer(List.OpenFileDialog1, Nothing)
                 Raise(List.add, "Click")
-                Assert.False(Player.playButton.Enabled)
+                Assert.True(Player.playButton.Enabled)
                 Assert.Equal(2, List.count)
+                Raise(List.ListBox1, "DragDrop", FileDrop(Many(29)))
+                AddWithButton(b)
+                Assert.Equal(32, List.count)
+                Assert.Equal(b, List.urlArray(31))
             End Sub)
     End Sub
 
@@ -73,6 +91,10 @@ Public Class PlayListTests
                 Assert.Equal(3, List.count)
                 Assert.Equal(c, Player.AxMediaPlayer1.URL)
                 Assert.Equal("third", Player.Label2.Text)
+                Dim more() As String = Many(32)
+                Raise(List.ListBox1, "DragDrop", FileDrop(more))
+                Assert.Equal(35, List.count)
+                Assert.Equal(more(31), List.urlArray(34))
             End Sub)
     End Sub
 
@@ -101,6 +123,8 @@ Public Class PlayListTests
     <Fact>
     Public Sub DeleteKeyAndDelButtonRemoveTheSelectedEntryAndStop()
         Dim files() As String = {Wav("keep", 3), Wav("drop by key", 3), Wav("drop by button", 3)}
+        Dim twin As String = Wav("twin", 3)
+        Dim other As String = Elsewhere(twin)
         Run(Sub()
                 Player.Show()
                 List.Show()
@@ -108,6 +132,7 @@ Public Class PlayListTests
                 List.ListBox1.SelectedIndex = 1
                 Raise(List.ListBox1, "KeyUp", New KeyEventArgs(Keys.Delete))
                 Assert.Equal({"keep", "drop by button"}, Names())
+                Assert.Equal({files(0), files(2)}, List.urlArray.Take(List.count))
                 Assert.False(Player.isPause)
                 Assert.True(Player.PictureBox1.Visible)
                 Thread.Sleep(100)
@@ -120,23 +145,39 @@ Public Class PlayListTests
                 Assert.Empty(Names())
                 Assert.Equal("", Player.AxMediaPlayer1.URL)
                 Assert.Equal("Ready", Player.StatusBarPanel1.Text)
+                ' An entry whose name is also the first one's.
+                Raise(List.ListBox1, "DragDrop", FileDrop(twin, other))
+                List.ListBox1.SelectedIndex = 1
+                Raise(List.ListBox1, "KeyUp", New KeyEventArgs(Keys.Delete))
+                Assert.Equal({twin}, List.urlArray.Take(List.count))
+                Raise(List.ListBox1, "DragDrop", FileDrop(other))
+                List.ListBox1.SelectedIndex = 1
+                Raise(List.del, "Click")
+                Assert.Equal({"twin"}, Names())
+                Assert.Equal({twin}, List.urlArray.Take(List.count))
             End Sub)
     End Sub
 
     <Fact>
     Public Sub ClearAllEmptiesTheListAndStopsButLeavesAnEmptyListAlone()
         Dim a As String = Wav("cleared", 3)
+        Dim early As String = Wav("again", 3)
+        Dim later As String = Elsewhere(early)
         Run(Sub()
                 Player.Show()
                 List.Show()
                 Raise(List.clearButton, "Click")
                 Assert.Equal("Welcome to GalvoFen", Player.Label2.Text)
-                Raise(List.ListBox1, "DragDrop", FileDrop(a))
+                Raise(List.ListBox1, "DragDrop", FileDrop(a, early))
                 Raise(List.clearButton, "Click")
                 Assert.Empty(Names())
                 Assert.Equal("", Player.AxMediaPlayer1.URL)
                 Assert.False(Player.stopButton.Enabled)
                 Assert.Equal("Ready", Player.StatusBarPanel1.Text)
+                Raise(List.ListBox1, "DragDrop", FileDrop(later))
+                List.ListBox1.SelectedIndex = 0
+                Raise(List.ListBox1, "DoubleClick")
+                Assert.Equal(later, Player.AxMediaPlayer1.URL)
             End Sub)
     End Sub
 
