@@ -108,6 +108,7 @@ Public Class Form2
         ' An empty URL means nothing has been loaded, so the user must pick a file before play can
         ' start.
         If GalvoFenPlayer.AxMediaPlayer1.URL = "" Then        'if player1's url is null then ......
+            GalvoFenPlayer.OpenFileDialog1.FileName = ""      'forget the last choice, so a cancel chooses nothing
             GalvoFenPlayer.OpenFileDialog1.ShowDialog()       ' open file open dialog
             ' The dialog result is not checked; only an empty file name counts as no choice.
             If GalvoFenPlayer.OpenFileDialog1.FileName <> "" Then         'if it has name
@@ -129,6 +130,7 @@ Public Class Form2
                 nextButton.Enabled = True                   'change state
             Else
                 playButton.Enabled = False                  'if it hasnot no name
+                Exit Sub                                    'and nothing to play
             End If
         Else
             ' The track bar is only enabled here when a file was already loaded.

@@ -295,6 +295,7 @@ Public Class GalvoFenPlayer
         ' An empty URL means nothing is loaded yet, so the user is asked for a file before play()
         ' is called.
         If (AxMediaPlayer1.URL) = "" Then
+            OpenFileDialog1.FileName = ""
             OpenFileDialog1.ShowDialog()
             If OpenFileDialog1.FileName <> "" Then
                 Timer1.Enabled = True
@@ -314,8 +315,10 @@ Public Class GalvoFenPlayer
                 preButton.Enabled = True
                 nextButton.Enabled = True
             Else
-                ' Cancelling with nothing loaded disables the play button until a file is added.
+                ' Cancelling with nothing loaded disables the play button until a file is added,
+                ' and nothing is played.
                 playButton.Enabled = False
+                Exit Sub
             End If
         Else
             TrackBar1.Enabled = True
@@ -457,6 +460,7 @@ Public Class GalvoFenPlayer
     End Sub
 
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+        OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
 
         If OpenFileDialog1.FileName <> "" Then
@@ -651,6 +655,9 @@ Public Class GalvoFenPlayer
     End Sub
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
+        ' A cancelled dialog in the compact window disables its Play; it is ready again each time
+        ' the window is opened.
+        Form2.playButton.Enabled = True
         Form2.Show()
         Me.Hide()
 

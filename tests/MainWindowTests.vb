@@ -51,6 +51,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub CancelledDialogsDisablePlayAndLoadNothing()
+        Dim file As String = Wav("chosen once", 3)
         Run(Sub()
                 Player.Show()
                 Answer(Player.OpenFileDialog1, Nothing)
@@ -67,6 +68,11 @@ Public Class MainWindowTests
                 Assert.Equal("", Player.AxMediaPlayer1.URL)
                 Assert.Equal(0, Forms.PlayList.ListBox1.Items.Count)
                 Assert.Equal(0, Forms.PlayList.count)
+                Answer(Player.OpenFileDialog1, file)
+                Raise(Player.OpenToolStripMenuItem, "Click")
+                Answer(Player.OpenFileDialog1, Nothing)
+                Raise(Player.OpenToolStripMenuItem, "Click")
+                Assert.Equal(1, Forms.PlayList.count)
             End Sub)
     End Sub
 

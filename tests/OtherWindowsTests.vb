@@ -69,6 +69,10 @@ Public Class OtherWindowsTests
                 Raise(Forms.Form2.playButton, "Click")
                 Assert.False(Forms.Form2.playButton.Enabled)
                 Assert.Equal("", Player.AxMediaPlayer1.URL)
+                Assert.False(Player.isPause)
+                Raise(Forms.Form2.playListButton, "Click")
+                Raise(Player.PictureBox4, "Click")
+                Assert.True(Forms.Form2.playButton.Enabled)
             End Sub)
     End Sub
 
