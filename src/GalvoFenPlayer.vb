@@ -558,8 +558,9 @@ Public Class GalvoFenPlayer
     Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.Scroll
 
         Try
+            ' At the end of the bar, ValueChanged has already moved c to the next entry.
             If TrackBar1.Value = 100 Then
-                AxMediaPlayer1.URL = PlayList.urlArray(PlayList.count + 1)
+                AxMediaPlayer1.URL = PlayList.urlArray(c)
             End If
             If AxMediaPlayer1.currentMedia.duration <> 0 Then
                 Dim Pos As Double

@@ -225,6 +225,9 @@ Public Class MainWindowTests
                 Player.TrackBar1.Value = 50
                 Raise(Player.TrackBar1, "Scroll")
                 Assert.Equal(20, Position)
+                Player.TrackBar1.Value = 100
+                Raise(Player.TrackBar1, "Scroll")
+                Assert.Equal(file, Player.AxMediaPlayer1.URL)
             End Sub)
     End Sub
 
