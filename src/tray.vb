@@ -18,6 +18,8 @@ Public Class tray
         ProgressBar1.Value = GalvoFenPlayer.TrackBar1.Value
 
         Icon1.Container.Add(ProgressBar1)
+        ' The bar stays on this hidden form, so the balloon's title shows its value.
+        Icon1.BalloonTipTitle = ProgressBar1.Value.ToString & "%"
         Icon1.ShowBalloonTip(1000)
         Icon1.Icon = Me.Icon
         GalvoFenPlayer.Hide()
@@ -30,6 +32,7 @@ Public Class tray
         ProgressBar1.Visible = True
         ProgressBar1.Value = GalvoFenPlayer.TrackBar1.Value
         Icon1.Container.Add(ProgressBar1)
+        Icon1.BalloonTipTitle = ProgressBar1.Value.ToString & "%"
         Icon1.ShowBalloonTip(1000)
     End Sub
 
@@ -37,6 +40,7 @@ Public Class tray
         ProgressBar1.Visible = True
         ProgressBar1.Value = GalvoFenPlayer.TrackBar1.Value
         Icon1.Container.Add(ProgressBar1)
+        Icon1.BalloonTipTitle = ProgressBar1.Value.ToString & "%"
         Icon1.ShowBalloonTip(1000)
     End Sub
 

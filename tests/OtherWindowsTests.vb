@@ -110,6 +110,7 @@ Public Class OtherWindowsTests
                 Player.TrackBar1.Value = 60
                 Raise(icon.Icon1, "Click")
                 Assert.Equal(60, icon.ProgressBar1.Value)
+                Assert.Equal("60%", icon.Icon1.BalloonTipTitle)
                 Raise(icon.Icon1, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
                 Assert.True(Player.Visible)
             End Sub)
