@@ -3,7 +3,7 @@ Imports System.IO
 Public Class GalvoFenPlayer
 
     ''' <summary>
-    ''' True while the playlist window is shown by playListButton_Click.
+    ''' True while the playlist window is shown by playListButton_Click or by a drop.
     ''' </summary>
     Private bool As Boolean = False
     ''' <summary>
@@ -207,6 +207,8 @@ Public Class GalvoFenPlayer
         Next
 
         Timer1.Enabled = True
+        isPause = True
+        playButton.BackgroundImage = My.Resources.BTN_PAUSE1
 
         Label2.Text = AxMediaPlayer1.currentMedia.name
 
@@ -214,6 +216,8 @@ Public Class GalvoFenPlayer
         ' Example: 3 files leave i at 3.
         PlayList.count += i
         PlayList.Show()
+        TTip.SetToolTip(playListButton, "Hide Playlist")
+        bool = True
         PictureBox1.Hide()
     End Sub
 

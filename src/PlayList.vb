@@ -45,6 +45,8 @@ Public Class PlayList
         Next
         Me.count = Me.count + i
         GalvoFenPlayer.Timer1.Enabled = True
+        GalvoFenPlayer.isPause = True
+        GalvoFenPlayer.playButton.BackgroundImage = My.Resources.BTN_PAUSE1
         GalvoFenPlayer.Label2.Text = GalvoFenPlayer.AxMediaPlayer1.currentMedia.name
         GalvoFenPlayer.PictureBox1.Hide()
     End Sub
