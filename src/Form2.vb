@@ -119,7 +119,7 @@ Public Class Form2
                 ' file's name.
                 PlayList.ListBox1.Items.Add(GalvoFenPlayer.AxMediaPlayer1.currentMedia.name)              'add to list box
                 GalvoFenPlayer.StatusBar1.Panels.Item(0).Text = GalvoFenPlayer.AxMediaPlayer1.URL           'get player music full path 
-                ReDim Preserve PlayList.urlArray(PlayList.count + 30), PlayList.mediaArray(PlayList.count + 30)
+                PlayList.MakeRoom(1)
                 PlayList.urlArray(PlayList.count) = GalvoFenPlayer.OpenFileDialog1.FileName                 'keep it in the playlist slots
                 PlayList.mediaArray(PlayList.count) = GalvoFenPlayer.AxMediaPlayer1.currentMedia.name
                 GalvoFenPlayer.c = PlayList.count

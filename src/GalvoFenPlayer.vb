@@ -188,7 +188,7 @@ Public Class GalvoFenPlayer
         ' myUpperBound is still 0 when passed, so this reads dimension 0, the last index of the
         ' dropped file list.
         Dim myUpperBound As Integer = MyFiles.GetUpperBound(myUpperBound)
-        ReDim Preserve PlayList.urlArray(PlayList.count + myUpperBound + 30), PlayList.mediaArray(PlayList.count + myUpperBound + 30)
+        PlayList.MakeRoom(myUpperBound + 1)
         Dim i As Integer
         For i = 0 To myUpperBound
             AxMediaPlayer1.mediaCollection.add(MyFiles(i))
@@ -308,7 +308,7 @@ Public Class GalvoFenPlayer
                 AxMediaPlayer1.mediaCollection.add(OpenFileDialog1.FileName)
                 PlayList.ListBox1.Items.Add(AxMediaPlayer1.currentMedia.name)
                 StatusBar1.Panels(0).Text = AxMediaPlayer1.URL
-                ReDim Preserve PlayList.urlArray(PlayList.count + 30), PlayList.mediaArray(PlayList.count + 30)
+                PlayList.MakeRoom(1)
                 PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
                 PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
                 c = PlayList.count
@@ -421,7 +421,7 @@ Public Class GalvoFenPlayer
 
             PlayList.ListBox1.Items.Add(AxMediaPlayer1.currentMedia.name)
             StatusBar1.Panels(0).Text = AxMediaPlayer1.URL
-            ReDim Preserve PlayList.urlArray(PlayList.count + 30), PlayList.mediaArray(PlayList.count + 30)
+            PlayList.MakeRoom(1)
             PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
             PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
             c = PlayList.count
@@ -475,7 +475,7 @@ Public Class GalvoFenPlayer
             PictureBox1.Hide()
             PlayList.ListBox1.Items.Add(AxMediaPlayer1.currentMedia.name)
             StatusBar1.Panels(0).Text = AxMediaPlayer1.URL
-            ReDim Preserve PlayList.urlArray(PlayList.count + 30), PlayList.mediaArray(PlayList.count + 30)
+            PlayList.MakeRoom(1)
             PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
             PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
             c = PlayList.count

@@ -4,14 +4,22 @@ Public Class PlayList
     ''' <summary>
     ''' Each playlist entry is kept in two parallel slots: urlArray(k) holds the full path and
     ''' mediaArray(k) the name shown in ListBox1, in the list's order. Both arrays start with 31
-    ''' slots (indices 0 to 30); each add first grows them to 31 slots past count, so the new
-    ''' entries fit and the slots past the last entry stay empty.
+    ''' slots (indices 0 to 30); each add first calls MakeRoom, so the new entries fit and the
+    ''' slots past the last entry stay empty.
     ''' </summary>
     Public urlArray(30), mediaArray(30) As String
     ''' <summary>
     ''' Number of slots filled so far, which is also the index the next added file is written to.
     ''' </summary>
     Public count As Integer = 0
+
+    ''' <summary>
+    ''' Grows both arrays before adding entries are written from slot count, keeping 30 empty
+    ''' slots past the last of them.
+    ''' </summary>
+    Public Sub MakeRoom(ByVal adding As Integer)
+        ReDim Preserve urlArray(count + adding + 29), mediaArray(count + adding + 29)
+    End Sub
 
     Public Sub New()
         InitializeComponent()
@@ -28,7 +36,7 @@ Public Class PlayList
         ' local is still 0, so this reads the upper bound of dimension 0. For example, 3 dropped
         ' files give 2.
         Dim count As Integer = filename.GetUpperBound(count)
-        ReDim Preserve urlArray(Me.count + count + 30), mediaArray(Me.count + count + 30)
+        MakeRoom(count + 1)
         Dim i As Integer
         Dim name As String
         For i = 0 To count
@@ -191,7 +199,7 @@ Public Class PlayList
             GalvoFenPlayer.AxMediaPlayer1.settings.autoStart = True
             GalvoFenPlayer.Timer1.Enabled = True
             sname = OpenFileDialog1.FileName
-            ReDim Preserve urlArray(Me.count + 30), mediaArray(Me.count + 30)
+            MakeRoom(1)
             If ListBox1.Items.Count = 0 Then
                 GalvoFenPlayer.AxMediaPlayer1.URL = OpenFileDialog1.FileName
                 GalvoFenPlayer.c = 0
