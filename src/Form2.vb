@@ -122,7 +122,7 @@ Public Class Form2
                 PlayList.MakeRoom(1)
                 PlayList.urlArray(PlayList.count) = GalvoFenPlayer.OpenFileDialog1.FileName                 'keep it in the playlist slots
                 PlayList.mediaArray(PlayList.count) = GalvoFenPlayer.AxMediaPlayer1.currentMedia.name
-                GalvoFenPlayer.c = PlayList.count
+                GalvoFenPlayer.currentIndex = PlayList.count
                 PlayList.count += 1
                 GalvoFenPlayer.Label2.Text = GalvoFenPlayer.AxMediaPlayer1.currentMedia.name                'change label text
                 playButton.Enabled = True                    'change state

@@ -5,7 +5,7 @@ Public Class GalvoFenPlayer
     ''' <summary>
     ''' True while the playlist window is shown by playListButton_Click or by a drop.
     ''' </summary>
-    Private bool As Boolean = False
+    Private isPlayListShown As Boolean = False
     ''' <summary>
     ''' Chooses between the maximize and restore images in the max button handlers. Only
     ''' maxButton_Click changes it.
@@ -14,7 +14,7 @@ Public Class GalvoFenPlayer
     Private isSizable As Boolean = True
     Private isMute As Boolean = False
 
-    Public c As Integer = 0
+    Public currentIndex As Integer = 0
 
     'form mode
 
@@ -202,7 +202,7 @@ Public Class GalvoFenPlayer
             ' New entries are placed after the existing ones, starting at slot PlayList.count.
             PlayList.urlArray(PlayList.count + i) = MyFiles(i)
             PlayList.mediaArray(PlayList.count + i) = AxMediaPlayer1.currentMedia.name
-            c = PlayList.count + i
+            currentIndex = PlayList.count + i
 
         Next
 
@@ -217,7 +217,7 @@ Public Class GalvoFenPlayer
         PlayList.count += i
         PlayList.Show()
         TTip.SetToolTip(playListButton, "Hide Playlist")
-        bool = True
+        isPlayListShown = True
         PictureBox1.Hide()
     End Sub
 
@@ -311,7 +311,7 @@ Public Class GalvoFenPlayer
                 PlayList.MakeRoom(1)
                 PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
                 PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
-                c = PlayList.count
+                currentIndex = PlayList.count
                 PlayList.count += 1
                 Label2.Text = AxMediaPlayer1.currentMedia.name
 
@@ -424,7 +424,7 @@ Public Class GalvoFenPlayer
             PlayList.MakeRoom(1)
             PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
             PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
-            c = PlayList.count
+            currentIndex = PlayList.count
             PlayList.count += 1
 
             Label2.Text = AxMediaPlayer1.currentMedia.name
@@ -444,15 +444,15 @@ Public Class GalvoFenPlayer
     Private Sub playListButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles playListButton.Click
 
 
-        If bool = False Then
+        If isPlayListShown = False Then
             PlayList.Show()
             TTip.SetToolTip(playListButton, "Hide Playlist")
-            bool = True
+            isPlayListShown = True
 
         Else
             PlayList.Hide()
             TTip.SetToolTip(playListButton, "Show Playlist")
-            bool = False
+            isPlayListShown = False
         End If
 
 
@@ -478,7 +478,7 @@ Public Class GalvoFenPlayer
             PlayList.MakeRoom(1)
             PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
             PlayList.mediaArray(PlayList.count) = AxMediaPlayer1.currentMedia.name
-            c = PlayList.count
+            currentIndex = PlayList.count
             PlayList.count += 1
 
             Label2.Text = AxMediaPlayer1.currentMedia.name
@@ -562,9 +562,9 @@ Public Class GalvoFenPlayer
     Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.Scroll
 
         Try
-            ' At the end of the bar, ValueChanged has already moved c to the next entry.
+            ' At the end of the bar, ValueChanged has already moved currentIndex to the next entry.
             If TrackBar1.Value = 100 Then
-                AxMediaPlayer1.URL = PlayList.urlArray(c)
+                AxMediaPlayer1.URL = PlayList.urlArray(currentIndex)
             End If
             If AxMediaPlayer1.currentMedia.duration <> 0 Then
                 Dim Pos As Double
@@ -621,15 +621,15 @@ Public Class GalvoFenPlayer
 
     Private Sub TrackBar1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
         ' The last part of the bar, from 97 to 100, loads the next entry, whether it is reached by
-        ' playback or by dragging. c moves on to the next entry, and from the last one back to
-        ' the first.
+        ' playback or by dragging. currentIndex moves on to the next entry, and from the last one
+        ' back to the first.
         If TrackBar1.Value >= 97 Then
-            If c + 1 < PlayList.ListBox1.Items.Count Then
-                c += 1
-                AxMediaPlayer1.URL = PlayList.urlArray(c)
+            If currentIndex + 1 < PlayList.ListBox1.Items.Count Then
+                currentIndex += 1
+                AxMediaPlayer1.URL = PlayList.urlArray(currentIndex)
             Else
-                c = 0
-                AxMediaPlayer1.URL = PlayList.urlArray(c)
+                currentIndex = 0
+                AxMediaPlayer1.URL = PlayList.urlArray(currentIndex)
             End If
 
 

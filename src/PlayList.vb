@@ -48,7 +48,7 @@ Public Class PlayList
             ListBox1.Items.Add(GalvoFenPlayer.AxMediaPlayer1.currentMedia.name)
             ' New entries are placed after the existing ones, starting at slot Me.count.
             urlArray(Me.count + i) = filename(i)
-            GalvoFenPlayer.c = Me.count + i
+            GalvoFenPlayer.currentIndex = Me.count + i
             mediaArray(Me.count + i) = GalvoFenPlayer.AxMediaPlayer1.currentMedia.name
         Next
         Me.count = Me.count + i
@@ -81,7 +81,7 @@ Public Class PlayList
         For i = 0 To urlArray.Length - 1
             If ListBox1.SelectedItem.Equals(mediaArray(i)) Then
                 GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                GalvoFenPlayer.c = i
+                GalvoFenPlayer.currentIndex = i
                 GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
                 GalvoFenPlayer.Label2.Text = mediaArray(i)
                 count = count + 1
@@ -115,11 +115,11 @@ Public Class PlayList
                     ' the slot leaves the arrays below.
                     If ListBox1.SelectedIndex - 1 <> -1 Then
                         urlArray(i) = urlArray(i - 1)
-                        GalvoFenPlayer.c = i - 1
+                        GalvoFenPlayer.currentIndex = i - 1
                         mediaArray(i) = mediaArray(i - 1)
                         GalvoFenPlayer.Label2.Text = ListBox1.Items(ListBox1.SelectedIndex - 1)
                         GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                        GalvoFenPlayer.c = i - 1
+                        GalvoFenPlayer.currentIndex = i - 1
                         GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
                         ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                     Else
@@ -139,7 +139,7 @@ Public Class PlayList
                                 GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
                                 mediaArray(i) = mediaArray(i + 1)
                                 GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                                GalvoFenPlayer.c = i
+                                GalvoFenPlayer.currentIndex = i
                                 ListBox1.Items.Remove(ListBox1.SelectedItem)
                             End If
 
@@ -169,7 +169,7 @@ Public Class PlayList
             For i = 0 To urlArray.Length - 1
                 If ListBox1.SelectedItem.Equals(mediaArray(i)) Then
                     GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                    GalvoFenPlayer.c = i
+                    GalvoFenPlayer.currentIndex = i
                     GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
                     GalvoFenPlayer.Label2.Text = mediaArray(i)
                     count = count + 1
@@ -202,7 +202,7 @@ Public Class PlayList
             MakeRoom(1)
             If ListBox1.Items.Count = 0 Then
                 GalvoFenPlayer.AxMediaPlayer1.URL = OpenFileDialog1.FileName
-                GalvoFenPlayer.c = 0
+                GalvoFenPlayer.currentIndex = 0
                 GalvoFenPlayer.PictureBox1.Hide()
                 ' The text after the last directory separator is the display name. For example,
                 ' "C:\Music\a.mp3" on Windows gives "a.mp3". It is stored in mediaArray so the list
@@ -253,7 +253,7 @@ Public Class PlayList
                     mediaArray(i) = mediaArray(i - 1)
                     GalvoFenPlayer.Label2.Text = ListBox1.Items(ListBox1.SelectedIndex - 1)
                     GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                    GalvoFenPlayer.c = i - 1
+                    GalvoFenPlayer.currentIndex = i - 1
                     GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
                     ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                 Else
@@ -269,7 +269,7 @@ Public Class PlayList
                             GalvoFenPlayer.StatusBarPanel1.Text = urlArray(i)
                             mediaArray(i) = mediaArray(i + 1)
                             GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
-                            GalvoFenPlayer.c = i
+                            GalvoFenPlayer.currentIndex = i
                             ListBox1.Items.Remove(ListBox1.SelectedItem)
                         End If
                     End If
