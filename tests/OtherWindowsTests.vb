@@ -8,7 +8,7 @@ Public Class OtherWindowsTests
     Public Sub AboutHidesTheMainWindowUntilItIsClosed()
         Run(Sub()
                 Player.Show()
-                Raise(Player.PlayToolStripMenuItem1, "Click")
+                Raise(Player.AboutToolStripMenuItem, "Click")
                 Dim box As About = Forms.About
                 Assert.False(Player.Visible)
                 Assert.True(box.Visible)
