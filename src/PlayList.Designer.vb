@@ -21,7 +21,7 @@ Partial Class PlayList
     Private Sub InitializeComponent()
         Me.ListBox1 = New System.Windows.Forms.ListBox
         Me.PictureBox3 = New System.Windows.Forms.PictureBox
-        Me.add = New System.Windows.Forms.PictureBox
+        Me.addButton = New System.Windows.Forms.PictureBox
         Me.del = New System.Windows.Forms.PictureBox
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
         Me.minButton = New System.Windows.Forms.PictureBox
@@ -29,7 +29,7 @@ Partial Class PlayList
         Me.clearButton = New System.Windows.Forms.Button
         Me.maxButton = New System.Windows.Forms.PictureBox
         CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.add, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.addButton, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.del, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.minButton, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.closeButton, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -58,15 +58,15 @@ Partial Class PlayList
         Me.PictureBox3.TabIndex = 39
         Me.PictureBox3.TabStop = False
         '
-        'add
+        'addButton
         '
-        Me.add.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
-        Me.add.BackgroundImage = My.Resources.add1
-        Me.add.Location = New System.Drawing.Point(12, 371)
-        Me.add.Name = "add"
-        Me.add.Size = New System.Drawing.Size(40, 19)
-        Me.add.TabIndex = 40
-        Me.add.TabStop = False
+        Me.addButton.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
+        Me.addButton.BackgroundImage = My.Resources.add1
+        Me.addButton.Location = New System.Drawing.Point(12, 371)
+        Me.addButton.Name = "addButton"
+        Me.addButton.Size = New System.Drawing.Size(40, 19)
+        Me.addButton.TabIndex = 40
+        Me.addButton.TabStop = False
         '
         'del
         '
@@ -135,7 +135,7 @@ Partial Class PlayList
         Me.Controls.Add(Me.minButton)
         Me.Controls.Add(Me.closeButton)
         Me.Controls.Add(Me.del)
-        Me.Controls.Add(Me.add)
+        Me.Controls.Add(Me.addButton)
         Me.Controls.Add(Me.PictureBox3)
         Me.Controls.Add(Me.ListBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
@@ -144,7 +144,7 @@ Partial Class PlayList
         Me.Name = "PlayList"
         Me.Text = "PlayList"
         CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.add, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.addButton, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.del, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.minButton, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.closeButton, System.ComponentModel.ISupportInitialize).EndInit()
@@ -155,7 +155,7 @@ Partial Class PlayList
 
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
-    Friend WithEvents add As System.Windows.Forms.PictureBox
+    Friend WithEvents addButton As System.Windows.Forms.PictureBox
     Friend WithEvents del As System.Windows.Forms.PictureBox
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents minButton As System.Windows.Forms.PictureBox

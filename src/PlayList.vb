@@ -188,8 +188,8 @@ Public Class PlayList
         End If
     End Sub
 
-    'add_Click
-    Private Sub add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles add.Click
+    'addButton_Click
+    Private Sub addButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addButton.Click
         ' The declared size does not matter, because Split replaces this array.
         Dim tmp(10) As String
         OpenFileDialog1.FileName = ""
@@ -311,18 +311,18 @@ Public Class PlayList
     End Sub
 
     ''''''''''''''''''''''''''''Dealing with MouseDown, MouseHover and MouseLeave Event '''''''
-    Private Sub add_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles add.MouseDown
+    Private Sub addButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles addButton.MouseDown
         ' Image suffix 1 is the resting look, 2 is hover and 3 is pressed. MouseLeave restores 1.
         ' The other buttons follow the same scheme.
-        add.BackgroundImage = My.Resources.add3
+        addButton.BackgroundImage = My.Resources.add3
     End Sub
 
-    Private Sub add_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles add.MouseHover
-        add.BackgroundImage = My.Resources.add2
+    Private Sub addButton_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles addButton.MouseHover
+        addButton.BackgroundImage = My.Resources.add2
     End Sub
 
-    Private Sub add_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles add.MouseLeave
-        add.BackgroundImage = My.Resources.add1
+    Private Sub addButton_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles addButton.MouseLeave
+        addButton.BackgroundImage = My.Resources.add1
     End Sub
 
     Private Sub del_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles del.MouseDown

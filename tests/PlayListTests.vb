@@ -19,7 +19,7 @@ Public Class PlayListTests
 
     Private Shared Sub AddWithButton(ByVal file As String)
         Answer(List.OpenFileDialog1, file)
-        Raise(List.add, "Click")
+        Raise(List.addButton, "Click")
     End Sub
 
     ''' <summary>Short files enough to fill more than the playlist's first 31 slots.</summary>
@@ -66,7 +66,7 @@ Public Class PlayListTests
                 Assert.Equal(2, List.count)
                 Assert.Equal(a, Player.AxMediaPlayer1.URL)
                 Answer(List.OpenFileDialog1, Nothing)
-                Raise(List.add, "Click")
+                Raise(List.addButton, "Click")
                 Assert.True(Player.playButton.Enabled)
                 Assert.Equal(2, List.count)
                 Raise(List.ListBox1, "DragDrop", FileDrop(Many(29)))
