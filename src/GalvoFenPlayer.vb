@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class GalvoFenPlayer
 
     ''' <summary>
@@ -185,14 +183,11 @@ Public Class GalvoFenPlayer
     End Sub
     Private Sub DomPlayer_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Dim MyFiles() As String = e.Data.GetData(DataFormats.FileDrop, True)
-        ' myUpperBound is still 0 when passed, so this reads dimension 0, the last index of the
-        ' dropped file list.
-        Dim myUpperBound As Integer = MyFiles.GetUpperBound(myUpperBound)
+        Dim myUpperBound As Integer = MyFiles.GetUpperBound(0)
         PlayList.MakeRoom(myUpperBound + 1)
         Dim i As Integer
         For i = 0 To myUpperBound
             AxMediaPlayer1.mediaCollection.add(MyFiles(i))
-            Dim name As String = Path.GetFileName(MyFiles(i))
 
             ' Assigning URL makes the file currentMedia so its name can be read. Because autoStart
             ' is set in Load, the last dropped file is the one left playing.
@@ -298,7 +293,7 @@ Public Class GalvoFenPlayer
 
         ' An empty URL means nothing is loaded yet, so the user is asked for a file before play()
         ' is called.
-        If (AxMediaPlayer1.URL) = "" Then
+        If AxMediaPlayer1.URL = "" Then
             OpenFileDialog1.FileName = ""
             OpenFileDialog1.ShowDialog()
             If OpenFileDialog1.FileName <> "" Then

@@ -32,16 +32,12 @@ Public Class PlayList
     Private Sub ListBox1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListBox1.DragDrop
         ' For a file drop, the data is an array of full paths, one for each dropped file.
         Dim filename As String() = e.Data.GetData(DataFormats.FileDrop, True)
-        ' The local count shadows the field, so the field is reached as Me.count below. Here the
-        ' local is still 0, so this reads the upper bound of dimension 0. For example, 3 dropped
-        ' files give 2.
-        Dim count As Integer = filename.GetUpperBound(count)
-        MakeRoom(count + 1)
+        ' The last index of the dropped files. For example, 3 dropped files give 2.
+        Dim upperBound As Integer = filename.GetUpperBound(0)
+        MakeRoom(upperBound + 1)
         Dim i As Integer
-        Dim name As String
-        For i = 0 To count
+        For i = 0 To upperBound
             GalvoFenPlayer.AxMediaPlayer1.mediaCollection.add(filename(i))
-            name = System.IO.Path.GetFileName(filename(i))
             GalvoFenPlayer.AxMediaPlayer1.URL = filename(i)
             ' The list text and mediaArray hold the same currentMedia.name. The double-click and
             ' Enter lookups find an entry by comparing the list text with mediaArray.
@@ -115,7 +111,6 @@ Public Class PlayList
                     ' the slot leaves the arrays below.
                     If ListBox1.SelectedIndex - 1 <> -1 Then
                         urlArray(i) = urlArray(i - 1)
-                        GalvoFenPlayer.currentIndex = i - 1
                         mediaArray(i) = mediaArray(i - 1)
                         GalvoFenPlayer.Label2.Text = ListBox1.Items(ListBox1.SelectedIndex - 1)
                         GalvoFenPlayer.AxMediaPlayer1.URL = urlArray(i)
@@ -190,8 +185,7 @@ Public Class PlayList
 
     'addButton_Click
     Private Sub addButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addButton.Click
-        ' The declared size does not matter, because Split replaces this array.
-        Dim tmp(10) As String
+        Dim tmp() As String
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
         Dim sname As String
