@@ -505,7 +505,7 @@ Public Class GalvoFenPlayer
             ' file gives 25. Setting Value raises ValueChanged, so reaching 97 here moves on to
             ' the next entry. With a zero duration the quotient is not finite, Convert.ToInt32
             ' throws, and the Catch ends this tick.
-            TrackBar1.Value = Convert.ToInt32(AxMediaPlayer1.Ctlcontrols.currentPosition / AxMediaPlayer1.currentMedia.duration * 100)
+            TrackBar1.Value = Convert.ToInt32(AxMediaPlayer1.Ctlcontrols.currentPosition / AxMediaPlayer1.currentMedia.duration * TrackBar1.Maximum)
             StatusBarPanel3.Text = "Time: " + AxMediaPlayer1.currentMedia.durationString
 
 
@@ -558,7 +558,7 @@ Public Class GalvoFenPlayer
 
         Try
             ' At the end of the bar, ValueChanged has already moved currentIndex to the next entry.
-            If TrackBar1.Value = 100 Then
+            If TrackBar1.Value = TrackBar1.Maximum Then
                 AxMediaPlayer1.URL = PlayList.urlArray(currentIndex)
             End If
             If AxMediaPlayer1.currentMedia.duration <> 0 Then
