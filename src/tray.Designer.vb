@@ -31,7 +31,7 @@ Partial Class tray
         'mytray
         '
         Me.mytray.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem})
-        Me.mytray.Name = "ContextMenuStrip1"
+        Me.mytray.Name = "mytray"
         Me.mytray.Size = New System.Drawing.Size(104, 26)
         '
         'ExitToolStripMenuItem

@@ -49,7 +49,7 @@ Public Class tray
         mytray.Show()
     End Sub
 
-    Private Sub ContextMenuStrip1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles mytray.MouseClick
+    Private Sub mytray_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles mytray.MouseClick
         mytray.Visible = True
         mytray.Show()
     End Sub
